@@ -497,6 +497,23 @@ Namespace DPDCloudService
         End Sub
     End Class
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, [Namespace]:="http://dpd.com/common/service/types/ParcelLifeCycleService/2.0")>  _
+    Public Enum StatusInfoStatus
+        
+        Start
+        
+        OnTheRoad
+        
+        DeliveryDepot
+        
+        CarLoad
+        
+        Delivered
+    End Enum
+    
     ''' <summary>
     ''' Root of the tracking data. One shipmentInfo is followed by repeated statusInfo and then
     ''' contactInfo elements, each list unwrapped and in that order.

@@ -116,6 +116,66 @@ Namespace DPDCloudService
         SearchByGeoData
     End Enum
     
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://cloud.dpd.com/")>  _
+    Public Enum ShipServiceType
+        
+        Classic
+        
+        Classic_Predict
+        
+        Classic_COD
+        
+        Classic_COD_Predict
+        
+        Shop_Delivery
+        
+        Shop_Return
+        
+        Classic_Return
+        
+        Express_830
+        
+        Express_10
+        
+        Express_12
+        
+        Express_18
+        
+        Express_12_Saturday
+        
+        Express_International
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://cloud.dpd.com/")>  _
+    Public Enum ShopServiceType
+        
+        PickupByConsignee
+        
+        DropOffByConsignor
+        
+        ReturnService
+        
+        ExchangeService
+    End Enum
+    
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.8.9032.0"),  _
+     System.SerializableAttribute(),  _
+     System.Xml.Serialization.XmlTypeAttribute(Namespace:="https://cloud.dpd.com/")>  _
+    Public Enum dpdServiceType
+        
+        PickupByConsignee
+        
+        DropOffByConsignor
+        
+        ReturnService
+        
+        ExchangeService
+    End Enum
+    
     ''' <summary>
     ''' DebuggerStepThrough makes the debugger step over these forwarding members.
     ''' </summary>
