@@ -24,14 +24,15 @@ Public Class CsetOrder
     Sub setOrder(path As String)
 
         Dim httpClient As New HttpClient()
-        httpClient.BaseAddress = New Uri("https://cloud-stage.dpd.com/")
+        httpClient.BaseAddress = New Uri(If(Environment.GetEnvironmentVariable("DPD_CLOUD_URL"), "https://cloud-stage.dpd.com/"))
         httpClient.DefaultRequestHeaders.Accept.Add(New Headers.MediaTypeWithQualityHeaderValue("application/json"))
 
         Dim lines As New List(Of String)
 
         ' The input is read as Windows-1252 with one field per line, so a file saved in
         ' another encoding garbles umlauts.
-        Using reader As New StreamReader(path & "\DPD_Paketdaten.txt", System.Text.Encoding.GetEncoding(1252))
+        System.Text.Encoding.RegisterProvider(System.Text.CodePagesEncodingProvider.Instance)
+        Using reader As New StreamReader(IO.Path.Combine(path, "DPD_Paketdaten.txt"), System.Text.Encoding.GetEncoding(1252))
             While (reader.Peek() >= 0)
                 lines.Add(reader.ReadLine())
             End While
@@ -152,7 +153,7 @@ Public Class CsetOrder
         Dim keyValue As String = json.SelectToken("LabelResponse.LabelPDF").ToString
         Dim data() As Byte = Convert.FromBase64String(keyValue)
         ' An existing file of the same name is overwritten.
-        File.WriteAllBytes(path & "\DPD_PDF.pdf", data)
+        File.WriteAllBytes(IO.Path.Combine(path, "DPD_PDF.pdf"), data)
 
         'JSON Auswahl der Paketnummer
 
@@ -172,7 +173,7 @@ Public Class CsetOrder
         PaketNr = Replace(PaketNr, Chr(34), "")
         PaketNr = Replace(PaketNr, "ParcelNo", "Paketnr.")
 
-        File.WriteAllText(path & "\DPD_Paketnummer.txt", PaketNr)
+        File.WriteAllText(IO.Path.Combine(path, "DPD_Paketnummer.txt"), PaketNr)
 
     End Sub
 
