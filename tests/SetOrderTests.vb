@@ -1,0 +1,61 @@
+Imports System.IO
+Imports System.Text
+Imports UglyToad.PdfPig
+Imports Xunit
+
+<Collection("StandIn")>
+Public Class SetOrderTests
+
+    Public Sub New(standIn As StandIn)
+    End Sub
+
+    ' One field a line, as CsetOrder.setOrder reads them; the credentials are the stand-in's account.
+    Private Shared Function InputLines() As String()
+        Return {"K1", "LS-4711", "17", "LS-4711-3", "0", "250", "Müller GmbH", "", "", "", "", "",
+            "Jürgen Größmann", "Hauptstraße", "DE", "50667", "Köln", "0221 123456", "16.12.2026", "17", "1",
+            "", "", "", "", "", "", "", "", "EvdeVikPartner", "PartnerToken", "2412", "EvdeVikStandIn", "12a", "", "Classic"}
+    End Function
+
+    Private Shared Function FolderWith(lines As IEnumerable(Of String)) As String
+        Dim folder = Directory.CreateTempSubdirectory("evdevik").FullName
+        Encoding.RegisterProvider(CodePagesEncodingProvider.Instance)
+        File.WriteAllLines(Path.Combine(folder, "DPD_Paketdaten.txt"), lines, Encoding.GetEncoding(1252))
+        Return folder
+    End Function
+
+    <Fact>
+    Public Sub BooksAParcelAndSavesItsLabelAndNumber()
+        Dim first = FolderWith(InputLines())
+        Dim second = FolderWith(InputLines())
+
+        Dim cso As New EvdeVik.CsetOrder
+        cso.setOrder(first)
+        cso.setOrder(second)
+
+        Dim number = File.ReadAllText(Path.Combine(first, "DPD_Paketnummer.txt"))
+        Assert.Matches("^Paketnr\.:\d{14}$", number)
+        Assert.NotEqual(number, File.ReadAllText(Path.Combine(second, "DPD_Paketnummer.txt")))
+        Using label = PdfDocument.Open(Path.Combine(first, "DPD_PDF.pdf"))
+            Dim text = label.GetPage(1).Text
+            Assert.Contains("Jürgen Größmann", text)
+            Assert.Contains("Hauptstraße 12a", text)
+            Assert.Contains("DE-50667 Köln", text)
+            Assert.Contains(number.Substring("Paketnr.:".Length), text)
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData(35, 0, "K1", GetType(ArgumentOutOfRangeException))>
+    <InlineData(36, 19, "siebzehn", GetType(FormatException))>
+    <InlineData(36, 32, "falsches Token", GetType(NullReferenceException))>
+    Public Sub StopsBeforeWritingAnyFile(lineCount As Integer, line As Integer, text As String, expected As Type)
+        Dim lines = InputLines().Take(lineCount).ToArray()
+        lines(line) = text
+        Dim folder = FolderWith(lines)
+
+        Assert.Throws(expected, Sub() Call New EvdeVik.CsetOrder().setOrder(folder))
+
+        Assert.Equal({"DPD_Paketdaten.txt"}, Directory.GetFiles(folder).Select(AddressOf Path.GetFileName))
+    End Sub
+
+End Class
