@@ -16,8 +16,8 @@ Imports Newtonsoft.Json.Linq
 Public Class CloudServer
     Implements IDisposable
 
-    Public Const RestPath = "/api/v1/setOrder"
-    Public Const SoapPath = "/services/v1/DPDCloudService.asmx"
+    Private Const RestPath = "/api/v1/setOrder"
+    Private Const SoapPath = "/services/v1/DPDCloudService.asmx"
     Private Const SoapNamespace = "http://schemas.xmlsoap.org/soap/envelope/"
     Private Const DpdNamespace = "https://cloud.dpd.com/"
 
