@@ -1,3 +1,4 @@
+Imports System.Diagnostics
 Imports System.IO
 Imports System.Text
 Imports UglyToad.PdfPig
@@ -18,9 +19,22 @@ Public Class SetOrderTests
 
     Private Shared Function FolderWith(lines As IEnumerable(Of String)) As String
         Dim folder = Directory.CreateTempSubdirectory("evdevik").FullName
-        Encoding.RegisterProvider(CodePagesEncodingProvider.Instance)
-        File.WriteAllLines(Path.Combine(folder, "DPD_Paketdaten.txt"), lines, Encoding.GetEncoding(1252))
+        File.WriteAllLines(Path.Combine(folder, "DPD_Paketdaten.txt"), lines, CodePagesEncodingProvider.Instance.GetEncoding(1252))
         Return folder
+    End Function
+
+    ' Runs the program as its users start it, on their German culture; DPD_CLOUD_URL names the stand-in.
+    Private Shared Function RunProgram(ParamArray args As String()) As (ExitCode As Integer, Errors As String)
+        Dim start As New ProcessStartInfo("dotnet") With {.RedirectStandardError = True}
+        start.ArgumentList.Add(Path.Combine(AppContext.BaseDirectory, "EvdeVik.dll"))
+        args.ToList().ForEach(AddressOf start.ArgumentList.Add)
+        start.Environment("LANG") = "de_DE.UTF-8"
+        start.Environment("LC_ALL") = "de_DE.UTF-8"
+        Using program = Process.Start(start)
+            Dim errors = program.StandardError.ReadToEnd()
+            program.WaitForExit()
+            Return (program.ExitCode, errors)
+        End Using
     End Function
 
     <Fact>
@@ -28,9 +42,8 @@ Public Class SetOrderTests
         Dim first = FolderWith(InputLines())
         Dim second = FolderWith(InputLines())
 
-        Dim cso As New EvdeVik.CsetOrder
-        cso.setOrder(first)
-        cso.setOrder(second)
+        Assert.Equal(0, RunProgram(first).ExitCode)
+        Assert.Equal(0, RunProgram(second).ExitCode)
 
         Dim number = File.ReadAllText(Path.Combine(first, "DPD_Paketnummer.txt"))
         Assert.Matches("^Paketnr\.:\d{14}$", number)
@@ -56,6 +69,14 @@ Public Class SetOrderTests
         Assert.Throws(expected, Sub() Call New EvdeVik.CsetOrder().setOrder(folder))
 
         Assert.Equal({"DPD_Paketdaten.txt"}, Directory.GetFiles(folder).Select(AddressOf Path.GetFileName))
+    End Sub
+
+    <Fact>
+    Public Sub StopsWhenNoFolderIsGiven()
+        Dim run = RunProgram()
+
+        Assert.NotEqual(0, run.ExitCode)
+        Assert.Contains("IndexOutOfRangeException", run.Errors)
     End Sub
 
 End Class

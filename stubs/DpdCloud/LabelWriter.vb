@@ -38,8 +38,7 @@ Friend Module LabelWriter
     End Function
 
     Private Function Pdf(pages As List(Of String()), settings As OrderSettingsType) As Byte()
-        Encoding.RegisterProvider(CodePagesEncodingProvider.Instance)
-        Dim winAnsi = Encoding.GetEncoding(1252)
+        Dim winAnsi = CodePagesEncodingProvider.Instance.GetEncoding(1252)
         ' Sizes in points: A6 is 298 x 420, A4 is 595 x 842, four A6 quarters.
         Dim a4 = settings.LabelSize = LabelSizeType.PDF_A4
         Dim position = settings.LabelStartPosition
