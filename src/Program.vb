@@ -107,7 +107,7 @@ Public Class CsetOrder
                     .OrderSettings = New OrderSettingsType With {
                         .LabelSize = "PDF_A6",
                         .LabelStartPosition = "UpperLeft",
-                        .ShipDate = ShipDate
+                        .ShipDate = Date.Parse(ShipDate, Globalization.CultureInfo.GetCultureInfo("de-DE"))
                     },
                     .OrderDataList = New List(Of OrderDataType) From {
                         New OrderDataType With {
@@ -141,16 +141,18 @@ Public Class CsetOrder
                 }
 
         ' PostAsJsonAsync serializes with the System.Text.Json web defaults, so property names
-        ' go out in camelCase. .Result blocks until the reply arrives, and the status code is
-        ' not read, so any body that comes back is parsed below.
+        ' go out in camelCase. .Result blocks until the reply arrives. An error status stops
+        ' here with the reply's text, before either file is written.
         Dim response As HttpResponseMessage = httpClient.PostAsJsonAsync("api/v1/setOrder", SetOrderRequest).Result
         Dim jsonStr As String = response.Content.ReadAsStringAsync().Result
+        If Not response.IsSuccessStatusCode Then Throw New HttpRequestException(CInt(response.StatusCode) & " " & response.ReasonPhrase & ": " & jsonStr)
 
         Dim json As JObject = JObject.Parse(jsonStr)
 
-        ' SelectToken returns Nothing when the path is absent, so a reply without
-        ' LabelResponse.LabelPDF ends in NullReferenceException before either file is written.
-        Dim keyValue As String = json.SelectToken("LabelResponse.LabelPDF").ToString
+        ' A refused order comes back with Ack false, its reasons in ErrorDataList and no
+        ' LabelResponse.LabelPDF; it stops here with the reply's text before either file is written.
+        Dim keyValue As String = json.SelectToken("LabelResponse.LabelPDF")?.ToString
+        If keyValue Is Nothing Then Throw New InvalidOperationException("The order was not booked: " & jsonStr)
         Dim data() As Byte = Convert.FromBase64String(keyValue)
         ' An existing file of the same name is overwritten.
         File.WriteAllBytes(IO.Path.Combine(path, "DPD_PDF.pdf"), data)
@@ -198,11 +200,10 @@ Public Class CsetOrder
 
     Public Class OrderSettingsType
         ''' <summary>
-        ''' CDate parses this literal with the current culture whenever an instance is created.
-        ''' setOrder replaces it with the file's ShipDate line, which is converted from text the
-        ''' same way.
+        ''' setOrder replaces this default with the file's ShipDate line, which it reads as a
+        ''' German date (day.month.year) whatever the current culture.
         ''' </summary>
-        Public Property ShipDate As Date = CDate("31.03.2025")
+        Public Property ShipDate As Date = #3/31/2025#
         Public Property LabelSize As String = ""
         Public Property LabelStartPosition As String = ""
     End Class

@@ -1,13 +1,11 @@
-Imports System.Globalization
 Imports System.Net
 Imports System.Net.Sockets
 Imports DpdCloud
 Imports Xunit
 
 ''' <summary>
-''' Starts the DPD Cloud stand-in in the test process on a free loopback port, points the
-''' program at it through DPD_CLOUD_URL, and sets the German culture that the program reads
-''' its dates and numbers with, whatever LANG is.
+''' Starts the DPD Cloud stand-in in the test process on a free loopback port and points the
+''' program at it through DPD_CLOUD_URL.
 ''' </summary>
 Public Class StandIn
     Implements IDisposable
@@ -16,7 +14,6 @@ Public Class StandIn
     Private ReadOnly server As CloudServer
 
     Public Sub New()
-        CultureInfo.DefaultThreadCurrentCulture = New CultureInfo("de-DE")
         Dim probe As New TcpListener(IPAddress.Loopback, 0)
         probe.Start()
         Url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, IPEndPoint).Port & "/"
