@@ -7,14 +7,11 @@ Imports EvdeVik.CsetOrder
 
 Module Program
     Sub main(args As String())
-        Dim args1(2) As String
         ' GetCommandLineArgs()(1) is the first argument after the executable path. It names
         ' the folder that holds the input file and receives both output files, and it throws
         ' IndexOutOfRangeException when no argument is given.
-        args1(0) = Environment.GetCommandLineArgs()(1)
-
         Dim cso As New CsetOrder
-        cso.setOrder(args1(0))
+        cso.setOrder(Environment.GetCommandLineArgs()(1))
 
     End Sub
 End Module
